@@ -495,4 +495,10 @@ Public Class Form5
     Private Sub Label3_Click(sender As Object, e As EventArgs) Handles Label3.Click
 
     End Sub
+
+    Private Sub Label7_Click(sender As Object, e As EventArgs) Handles Label7.Click
+        Form4.Show()
+        My.Computer.Audio.Stop()
+        Me.Close()
+    End Sub
 End Class

@@ -45,17 +45,36 @@ Module Drive
         Return {"roadmover", "racemover1", "racemover2", "racemover3"}.Select(Function(n) Clock(race, n)).ToArray()
     End Function
 
-    ''' <summary>Scores points the way the game does: car1 leaves the bottom and racemover1 counts it.</summary>
+    ''' <summary>
+    ''' Scores points the way the game does: car1 leaves the bottom and racemover1 counts it, then
+    ''' Timer1 and Timer2 poll the score.
+    ''' </summary>
     Sub Score(race As Form, points As Integer)
         For i = 1 To points
             race.Controls("car1").Top = race.Height
             Tick(Clock(race, "racemover1"))
+            Tick(Clock(race, "Timer1"))
+            Tick(Clock(race, "Timer2"))
         Next
     End Sub
 
+    Private Function Flag(player As Object, name As String) As Boolean
+        Return CBool(GetType(Media.SoundPlayer).GetField(name, Hidden).GetValue(player))
+    End Function
+
+    ''' <summary>
+    ''' Whether the music that a race started plays. Mono's player starts its loop on another thread,
+    ''' which clears a Stop that comes before it, so this first waits until that loop has loaded the
+    ''' sound, as it has long before a crash or a quit in a real race.
+    ''' </summary>
     Function MusicPlaying() As Boolean
         Dim player = GetType(Devices.Audio).GetField("m_Player", Hidden).GetValue(MyProject.Computer.Audio)
-        Return player IsNot Nothing AndAlso Not CBool(GetType(Media.SoundPlayer).GetField("stopped", Hidden).GetValue(player))
+        If player Is Nothing Then Return False
+        Dim waited = Stopwatch.StartNew()
+        While Not Flag(player, "load_completed") AndAlso waited.ElapsedMilliseconds < 2000
+            Threading.Thread.Sleep(5)
+        End While
+        Return Not Flag(player, "stopped")
     End Function
 
     ''' <summary>Closes every form and the music that a test left behind.</summary>

@@ -20,6 +20,21 @@ Public Class RaceTests
     End Sub
 
     <Fact>
+    Sub MenuOpensEachRaceWhichLoadsAndRuns()
+        Dim names = {"Form1", "courseBleu1", "courseJaune1", "courseMoto1", "Form5"}
+        For i = 0 To 4
+            Dim race = Open(Races(i))
+            Assert.Equal(names(i), race.Name)
+            Assert.False(MyProject.Forms.Form4.Visible)
+            Assert.NotNull(CType(race.Controls("car"), PictureBox).Image)
+            Assert.True(MusicPlaying())
+            Tick(Clock(race, "roadmover"))
+            Assert.Equal("speed5", race.Controls("Label2").Text)
+            CloseAll()
+        Next
+    End Sub
+
+    <Fact>
     Sub EachRaceWrapsItsStripesAndScoresTheVehiclesThatLeave()
         For Each button In Races
             Dim race = Open(button)

@@ -235,6 +235,8 @@ Public Class Form1
         ' Load reads neither argument. It must run again so that road points at the new stripe
         ' boxes and speed returns to 5.
         Form1_Load(e, e)
+        ' The REPLAY button that had the focus is gone; the form takes it back for the arrow keys.
+        Me.Focus()
 
     End Sub
 

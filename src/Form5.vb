@@ -201,6 +201,8 @@ Public Class Form5
         Me.Controls.Clear()
         InitializeComponent()
         Form5_Load(e, e)
+        ' The REPLAY button that had the focus is gone; the form takes it back for the arrow keys.
+        Me.Focus()
         My.Computer.Audio.ToString()
     End Sub
     ''' <summary>

@@ -303,6 +303,8 @@ Public Class courseBleu1
         ' Load does not fire again on its own, so it is called directly to restart music, reset
         ' speed to 5 and refill road.
         courseBleu1_Load(e, e)
+        ' The REPLAY button that had the focus is gone; the form takes it back for the arrow keys.
+        Me.Focus()
 
 
 

@@ -216,6 +216,8 @@ Public Class courseJaune1
         ' Load must run after InitializeComponent, or road would still point at the cleared stripe
         ' boxes.
         courseJaune1_Load(e, e)
+        ' The REPLAY button that had the focus is gone; the form takes it back for the arrow keys.
+        Me.Focus()
 
     End Sub
 

@@ -503,5 +503,7 @@ Public Class courseMoto1
         ' InitializeComponent built new PictureBoxes, so Load must run again to point road at
         ' them. It also resets speed to 5, which the speed table never does at score 0.
         courseMoto1_Load(e, e)
+        ' The REPLAY button that had the focus is gone; the form takes it back for the arrow keys.
+        Me.Focus()
     End Sub
 End Class

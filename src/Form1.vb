@@ -230,6 +230,12 @@ Public Class Form1
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' The score is reset first so the speed, banner and level logic start again from zero.
         score = 0
+        ' The old timers and controls are disposed first, or each replay would leave them ticking
+        ' and holding their handles.
+        components.Dispose()
+        While Me.Controls.Count > 0
+            Me.Controls(0).Dispose()
+        End While
         Me.Controls.Clear()
         Me.InitializeComponent()
         ' Load reads neither argument. It must run again so that road points at the new stripe
@@ -440,13 +446,15 @@ Public Class Form1
         End If
         ' 601 is the win score, reached right after the twenty-fourth 25-point step. Movement
         ' stops, but the timers here keep firing.
-        If score = 601 Then
+        If score >= 601 Then
             PictureBox9.Visible = True
             Button1.Visible = True
             roadmover.Stop()
             racemover1.Stop()
             racemover2.Stop()
             racemover3.Stop()
+            PictureBox8.Visible = False
+            PictureBox7.Visible = False
             Label4.Visible = True
             Label4.Text = "FELICITATION VOUS AVEZ GAGNER LE JEU CAR GAME 2.0"
         End If
@@ -531,7 +539,7 @@ Public Class Form1
         If score = 576 Then
             Label6.Text = "24"
         End If
-        If score = 601 Then
+        If score >= 601 Then
             Label6.Text = "25"
         End If
 

@@ -195,6 +195,12 @@ Public Class Form5
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         score = 0
+        ' The old timers and controls are disposed first, or each replay would leave them ticking
+        ' and holding their handles.
+        components.Dispose()
+        While Me.Controls.Count > 0
+            Me.Controls(0).Dispose()
+        End While
         ' InitializeComponent builds new controls and timers at their designer positions and
         ' visibility; the road array still points at the old strips, so Form5_Load must run
         ' afterwards to refill it and set speed back to 5.
@@ -394,15 +400,17 @@ Public Class Form5
         If score = 580 Then
             Label4.Visible = False
         End If
-        ' Reaching 601 stops the game timers but not this one, so this block runs again on every
-        ' tick while the score stays at 601.
-        If score = 601 Then
+        ' Reaching 601, or passing it between two ticks, stops the game timers but not this one, so
+        ' this block runs again on every tick after the win.
+        If score >= 601 Then
             PictureBox9.Visible = True
             Button1.Visible = True
             roadmover.Stop()
             racemover1.Stop()
             racemover2.Stop()
             racemover3.Stop()
+            PictureBox8.Visible = False
+            PictureBox7.Visible = False
             Label4.Visible = True
             Label4.Text = "FELICITATION VOUS AVEZ GAGNER LE JEU CAR GAME 2.0"
         End If
@@ -485,7 +493,7 @@ Public Class Form5
         If score = 576 Then
             Label6.Text = "24"
         End If
-        If score = 601 Then
+        If score >= 601 Then
             Label6.Text = "25"
         End If
     End Sub

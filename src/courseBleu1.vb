@@ -260,7 +260,7 @@ Public Class courseBleu1
 
 
         ' At 125 the movers stop, but Timer1 and Timer2 keep running.
-        If score = 125 Then
+        If score >= 125 Then
             PictureBox9.Visible = True
             Button1.Visible = True
 
@@ -268,6 +268,8 @@ Public Class courseBleu1
             racemover1.Stop()
             racemover2.Stop()
             racemover3.Stop()
+            PictureBox8.Visible = False
+            PictureBox7.Visible = False
             Label4.Visible = True
             Label4.Text = "FELICITATION VOUS AVEZ GAGNER CAR GAME"
         End If
@@ -294,6 +296,12 @@ Public Class courseBleu1
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         score = 0
+        ' The old timers and controls are disposed first, or each replay would leave them ticking
+        ' and holding their handles.
+        components.Dispose()
+        While Me.Controls.Count > 0
+            Me.Controls(0).Dispose()
+        End While
 
         ' Re-running InitializeComponent rebuilds every control and timer with designer values.
         ' Assigning the WithEvents fields rewires their Handles clauses.

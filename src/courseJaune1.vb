@@ -209,6 +209,12 @@ Public Class courseJaune1
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         score = 0
+        ' The old timers and controls are disposed first, or each replay would leave them ticking
+        ' and holding their handles.
+        components.Dispose()
+        While Me.Controls.Count > 0
+            Me.Controls(0).Dispose()
+        End While
         ' InitializeComponent creates new controls and timers, and the WithEvents fields move the
         ' handlers onto them.
         Me.Controls.Clear()
@@ -247,7 +253,8 @@ Public Class courseJaune1
 
     ''' <summary>
     ''' Each level lasts 25 points; its message appears at 25k + 1 and is hidden at 25k + 5, e.g. 26
-    ''' to 30. The checks use equality, so this relies on score rising one at a time.
+    ''' to 30. The banner checks use equality, so they rely on score rising one at a time; the win
+    ''' holds for any score from 601 on, even one that passed 601 between two ticks.
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         If (score = 26) Then
@@ -448,13 +455,15 @@ Public Class courseJaune1
         End If
 
         ' At 601 the game is won: the same four timers stop as in endgame, and REPLAY is shown.
-        If (score = 601) Then
+        If (score >= 601) Then
             PictureBox9.Visible = True
             Button1.Visible = True
             roadmover.Stop()
             racemover1.Stop()
             racemover2.Stop()
             racemover3.Stop()
+            PictureBox8.Visible = False
+            PictureBox7.Visible = False
             Label4.Visible = True
             Label4.Text = "FELICITATION VOUS AVEZ GAGNER LE JEU CAR GAME 2.0"
         End If
@@ -540,7 +549,7 @@ Public Class courseJaune1
         If (score = 576) Then
             Label6.Text = "24"
         End If
-        If (score = 601) Then
+        If (score >= 601) Then
             Label6.Text = "25"
         End If
     End Sub

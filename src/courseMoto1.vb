@@ -20,7 +20,7 @@ Public Class courseMoto1
 
     ''' <summary>
     ''' Level n starts at score 25(n - 1) + 1, so level 3 shows at 51. The label changes only on an
-    ''' exact match and keeps its text in between.
+    ''' exact match, or from 601 on for the last level, and keeps its text in between.
     ''' </summary>
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
 
@@ -96,7 +96,7 @@ Public Class courseMoto1
         If score = 576 Then
             Label6.Text = "24"
         End If
-        If score = 601 Then
+        If score >= 601 Then
             Label6.Text = "25"
         End If
 
@@ -270,13 +270,15 @@ Public Class courseMoto1
         End If
         ' Score 601 ends the run as a win. Timer1 and Timer2 keep ticking, but score stops
         ' changing once the movers stop.
-        If score = 601 Then
+        If score >= 601 Then
             PictureBox9.Visible = True
             Button1.Visible = True
             roadmover.Stop()
             racemover1.Stop()
             racemover2.Stop()
             racemover3.Stop()
+            PictureBox8.Visible = False
+            PictureBox7.Visible = False
             Label4.Visible = True
             Label4.Text = "FELICITATION VOUS AVEZ GAGNER LE JEU CAR GAME 2.0"
 
@@ -495,9 +497,14 @@ Public Class courseMoto1
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         score = 0
-        ' Controls.Clear only detaches the old controls. InitializeComponent builds a full new
-        ' set, and reassigning the WithEvents fields moves every handler onto the new timers and
-        ' controls.
+        ' Controls.Clear only detaches the old controls, so they and the old timers are disposed
+        ' first, or each replay would leave them ticking and holding their handles.
+        ' InitializeComponent builds a full new set, and reassigning the WithEvents fields moves
+        ' every handler onto the new timers and controls.
+        components.Dispose()
+        While Me.Controls.Count > 0
+            Me.Controls(0).Dispose()
+        End While
         Me.Controls.Clear()
         InitializeComponent()
         ' InitializeComponent built new PictureBoxes, so Load must run again to point road at

@@ -153,7 +153,14 @@ Public Class RaceTests
             Assert.False(banner.Visible)
             Score(race, win - 31)
             Assert.True(Running(race))
-            Score(race, 1)
+            ' Two cars leave between two polls, so the score steps from one below the win to one
+            ' past it.
+            For n = 1 To 2
+                race.Controls("car" & n).Top = race.Height
+                Tick(Clock(race, "racemover" & n))
+            Next
+            Tick(Clock(race, "Timer1"))
+            Tick(Clock(race, "Timer2"))
             Assert.True(race.Controls("PictureBox9").Visible)
             Assert.True(race.Controls("Button1").Visible)
             Assert.StartsWith("FELICITATION VOUS AVEZ GAGNER", banner.Text)

@@ -163,10 +163,10 @@ Public Class Form5
             Label1.Text = "score" & score
             ' Respawns the car above the form; with a Height of 81, Top lands between -81 and
             ' -281, which gives a random delay before it reappears.
-            car1.Top = 0 - CInt(Math.Ceiling(Rnd() * 200) + car1.Height)
+            car1.Top = 0 - (Math.Ceiling(Rnd() * 200) + car1.Height)
             ' The lanes are Left 0 to 50 for car1, 80 to 150 for car2 and 180 to 300 for car3;
             ' with the 35-pixel width, car1 and car2 can overlap by up to 5 pixels.
-            car1.Left = CInt(Math.Ceiling(CDbl(Rnd() * 50))) + 0
+            car1.Left = Math.Ceiling(Rnd() * 50) + 0
         End If
     End Sub
 
@@ -177,8 +177,8 @@ Public Class Form5
         If car2.Top >= Me.Height Then
             score += 1
             Label1.Text = "score" & score
-            car2.Top = 0 - CInt(Math.Ceiling(Rnd() * 200) + car2.Height)
-            car2.Left = CInt(Math.Ceiling(CDbl(Rnd() * 70))) + 80
+            car2.Top = 0 - (Math.Ceiling(Rnd() * 200) + car2.Height)
+            car2.Left = Math.Ceiling(Rnd() * 70) + 80
         End If
     End Sub
 
@@ -188,8 +188,8 @@ Public Class Form5
         If car3.Top >= Me.Height Then
             score += 1
             Label1.Text = "score" & score
-            car3.Top = 0 - CInt(Math.Ceiling(Rnd() * 200) + car3.Height)
-            car3.Left = CInt(Math.Ceiling(CDbl(Rnd() * 120))) + 180
+            car3.Top = 0 - (Math.Ceiling(Rnd() * 200) + car3.Height)
+            car3.Left = Math.Ceiling(Rnd() * 120) + 180
         End If
     End Sub
 

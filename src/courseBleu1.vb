@@ -195,10 +195,10 @@ Public Class courseBleu1
             Label1.Text = "score" & score
             ' The car respawns fully above the form, between 0 and 200 px plus its own height, so
             ' spacing between cars varies per pass.
-            car1.Top = 0 - CInt(Math.Ceiling(Rnd() * 200) + car1.Height)
+            car1.Top = 0 - (Math.Ceiling(Rnd() * 200) + car1.Height)
             ' Each car keeps its own column. This one spawns at Left 0–50, car2 at 80–150 and car3
             ' at 180–300.
-            car1.Left = CInt(Math.Ceiling(Rnd() * 50)) + 0
+            car1.Left = Math.Ceiling(Rnd() * 50) + 0
         End If
     End Sub
     Private Sub racemover2_Tick(sender As Object, e As EventArgs) Handles racemover2.Tick
@@ -206,8 +206,8 @@ Public Class courseBleu1
         If car2.Top >= Me.Height Then
             score += 1
             Label1.Text = "score" & score
-            car2.Top = 0 - CInt(Math.Ceiling(Rnd() * 200) + car2.Height)
-            car2.Left = CInt(Math.Ceiling(Rnd() * 70)) + 80
+            car2.Top = 0 - (Math.Ceiling(Rnd() * 200) + car2.Height)
+            car2.Left = Math.Ceiling(Rnd() * 70) + 80
         End If
     End Sub
     Private Sub racemover3_Tick(sender As Object, e As EventArgs) Handles racemover3.Tick
@@ -215,8 +215,8 @@ Public Class courseBleu1
         If car3.Top >= Me.Height Then
             score += 1
             Label1.Text = "score" & score
-            car3.Top = 0 - CInt(Math.Ceiling(Rnd() * 200) + car3.Height)
-            car3.Left = CInt(Math.Ceiling(Rnd() * 120)) + 180
+            car3.Top = 0 - (Math.Ceiling(Rnd() * 200) + car3.Height)
+            car3.Left = Math.Ceiling(Rnd() * 120) + 180
         End If
     End Sub
 

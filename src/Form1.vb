@@ -208,7 +208,7 @@ Public Class Form1
 
 
         ' Same step as car1: half the speed, rounded to even.
-        car3.Top += ((speed * 1) / 2)
+        car3.Top += speed / 2
         If car3.Top >= Me.Height Then
             score += 1
             Label1.Text = "score" & score

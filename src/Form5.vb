@@ -183,8 +183,8 @@ Public Class Form5
     End Sub
 
     Private Sub racemover3_Tick(sender As Object, e As EventArgs) Handles racemover3.Tick
-        ' speed * 1 / 2 equals speed / 2, so car3 moves at the same rate as car1.
-        car3.Top += speed * 1 / 2
+        ' car3 moves at the same rate as car1.
+        car3.Top += speed / 2
         If car3.Top >= Me.Height Then
             score += 1
             Label1.Text = "score" & score

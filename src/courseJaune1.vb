@@ -195,7 +195,7 @@ Public Class courseJaune1
     End Sub
 
     Private Sub racemover3_Tick(sender As Object, e As EventArgs) Handles racemover3.Tick
-        car3.Top += speed * 1 / 2
+        car3.Top += speed / 2
         If car3.Top >= Me.Height Then
             score += 1
             Label1.Text = "score" & score

@@ -288,9 +288,8 @@ Public Class courseMoto1
 
   
     Private Sub racemover3_Tick(sender As Object, e As EventArgs) Handles racemover3.Tick
-        ' The multiplication runs first, so this equals speed / 2 and car3 falls at the same rate
-        ' as car1.
-        car3.Top += speed * 1 / 2
+        ' car3 falls at the same rate as car1.
+        car3.Top += speed / 2
         ' The form has no border, so Height is 500. A point counts only once the top edge is past
         ' the bottom, with the car fully off screen.
         If car3.Top >= Me.Height Then

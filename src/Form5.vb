@@ -209,7 +209,6 @@ Public Class Form5
         Form5_Load(e, e)
         ' The REPLAY button that had the focus is gone; the form takes it back for the arrow keys.
         Me.Focus()
-        My.Computer.Audio.ToString()
     End Sub
     ''' <summary>
     ''' PictureBox7 resumes and PictureBox8 pauses; both sit in the top-left corner and only one is

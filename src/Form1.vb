@@ -177,8 +177,8 @@ Public Class Form1
         car1.Top += speed / 2
 
         If car1.Top >= Me.Height Then
-            ' A point is scored whenever a vehicle leaves the bottom edge. Since score only ever
-            ' rises by 1, the exact-equality checks in Timer1 and Timer2 cannot skip a threshold.
+            ' A point is scored whenever a vehicle leaves the bottom edge. Two vehicles can leave
+            ' between two polls of Timer1 and Timer2, so an equality check there can be missed.
             score += 1
             Label1.Text = "score" & score
             ' Rnd is in [0, 1), so the respawn height is 0 to 200 px above the top plus the car

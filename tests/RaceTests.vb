@@ -1,5 +1,5 @@
 ''' <summary>
-''' The race jobs, each through all five races as the menu opens them, then the rules they rest on.
+''' What each race does, through all five races as the menu opens them, then the rules it rests on.
 ''' </summary>
 Public Class RaceTests
     Implements IDisposable
